@@ -1,0 +1,53 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OffsetCompeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OffsetCompensationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveToFlashToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreDefaultParameterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TuningToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TuningToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MotorDatatbaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConversionFactorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConversionFactorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CanOpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PDOMappingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebugToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CanOpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PDOMappingToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DebugToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BrakeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrakeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MotorParametersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MotorParametersToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParametersToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Axis1_Status As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Axis1_Label As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Axis1_Label_Status As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Axis2_Label As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Axis2_Status As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Axis2_Label_Status As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Stop_Button As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+End Class
