@@ -63,7 +63,7 @@ Public Class AxisStatus
 
                     m_srv.ReadOutputRegisters(247, 551, 15, valore) ' legge le variabili comandate
 
-                    m_absrel.Checked = Not valore(0)
+                    m_absrel.Checked = valore(0) = 0
                     ' The register holds thousandths of an ampere, so a raw 1500 shows as 1.500.
                     valore_d = SignedValue(valore(1)) / 1000
                     m_TargetTorque.Value = valore_d
@@ -94,7 +94,7 @@ Public Class AxisStatus
                     SelectMode(valore(0))
                     m_srv.ReadOutputRegisters(247, 601, 15, valore) ' legge le variabili comandate
 
-                    m_absrel.Checked = Not valore(0)
+                    m_absrel.Checked = valore(0) = 0
                     valore_d = SignedValue(valore(1)) / 1000
                     m_TargetTorque.Value = valore_d
                     m_TargetSpeed.Value = SignedValueLong(valore(2) + (65536 * valore(3)))
