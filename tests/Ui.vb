@@ -72,6 +72,7 @@ Public Module Ui
     End Sub
 
     Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
+        Answered.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible AndAlso Answered.Add(f) Then
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
