@@ -141,6 +141,7 @@ Module Funzioni_Varie
                     ' divides as floating point, so an interval that does not divide 2000 evenly
                     ' still compares correctly.
                     If Fault_Counter_Axis1 > (2000 / MainForm.Timer.Interval + 1) Then
+                        Fault_Counter_Axis1 = 0
                         If Fault_Index_Axis1 >= a.Count - 1 Then
                             Fault_Index_Axis1 = 0
                         Else
@@ -166,6 +167,7 @@ Module Funzioni_Varie
                     Fault_Counter_Axis2 = Fault_Counter_Axis2 + 1
 
                     If Fault_Counter_Axis2 > (2000 / MainForm.Timer.Interval + 1) Then
+                        Fault_Counter_Axis2 = 0
                         If Fault_Index_Axis2 >= a.Count - 1 Then
                             Fault_Index_Axis2 = 0
                         Else
