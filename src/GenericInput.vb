@@ -270,7 +270,7 @@ Public Class GenericInput
 
     Private Sub DataGridView_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView.CellValidating
 
-        Dim newInteger As Long
+        Dim newInteger As Double
 
         On Error Resume Next
 
@@ -278,7 +278,7 @@ Public Class GenericInput
 
             If IsNumeric(e.FormattedValue) Then
 
-                newInteger = Convert.ToInt64(e.FormattedValue)
+                newInteger = Convert.ToDouble(e.FormattedValue)
 
                 ' The limits apply to the number as typed in the grid, before it is scaled.
                 If newInteger > aMax(e.RowIndex) Or newInteger < aMin(e.RowIndex) Then

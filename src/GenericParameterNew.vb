@@ -249,12 +249,12 @@ Public Class GenericParameterNew
         ' Limits are compared with the value as typed, in display units, before it is scaled.
         If e.ColumnIndex = 1 Then
 
-            Dim dwValue As Long
+            Dim dwValue As Double
             Dim myHexVal As String
 
             If (aType(e.RowIndex) = 0) Or (aType(e.RowIndex) = 1) Then
                 If IsNumeric(e.FormattedValue) Then
-                    dwValue = Convert.ToInt64(e.FormattedValue)
+                    dwValue = Convert.ToDouble(e.FormattedValue)
 
 
                     If dwValue > aMax(e.RowIndex) Or dwValue < aMin(e.RowIndex) Then
