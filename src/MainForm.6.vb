@@ -118,8 +118,8 @@ Partial Public Class MainForm
         CommunicationParameters.ShowDialog()
     End Sub
     Private Sub DigitalIOConfigurationToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DigitalIOConfigurationToolStripMenuItem.Click
-        Dim _form As New IO_Configuration
         If m_CONNECTED Then
+            Dim _form As New IO_Configuration
             _form.MdiParent = Me
             _form.Show()
         End If
