@@ -618,13 +618,11 @@ Public Class Scope
         Next
 
         Dim p As String
-        Dim l As Integer
 
         p = Trim(System.Reflection.Assembly.GetExecutingAssembly().Location)
-        l = p.LastIndexOf("\")
-        p = p.Substring(0, l)
+        p = System.IO.Path.GetDirectoryName(p)
 
-        objWriter = System.IO.File.CreateText(p & "\BSCOPE.GRF")
+        objWriter = System.IO.File.CreateText(System.IO.Path.Combine(p, "BSCOPE.GRF"))
 
         ' File layout: the sample period (register 1993 times register 1995 + 1), then samples per
         ' trace, then three blocks of eight lines (signal, 1-based channel, enable), two zero
