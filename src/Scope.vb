@@ -152,7 +152,7 @@ Public Class Scope
 
             T_DELAY.Value = registers2(4)
             T_CHANNEL.SelectedIndex = registers2(1)
-            If registers2(0) = 0 Then
+            If registers2(0) = 1 Then
                 T_MODE.SelectedIndex = 0
             Else
                 T_MODE.SelectedIndex = 1

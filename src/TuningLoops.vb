@@ -373,7 +373,7 @@ Public Class TuningLoops
             mScope.T_DELAY.Value = 3
             m_srv.ReadOutputRegisters(247, m_BaseAddress + 14, 1, aVal)
             mScope.T_VALUE.Value = aVal(0) / 4000
-            mScope.T_MODE.SelectedValue = 1
+            mScope.T_MODE.SelectedIndex = 1
             Dim mL As Integer
             ' The capture length is one period of c_FREQ stretched by the duty cycle, plus both
             ' delays, in steps of 256 × mTick/1000 ms. For example, 25 Hz, 50 %, delays 3 and 3,
@@ -467,7 +467,7 @@ Public Class TuningLoops
 
             mScope.T_VALUE.Value = v_SPEED.Value / 4
 
-            mScope.T_MODE.SelectedValue = 1
+            mScope.T_MODE.SelectedIndex = 1
             Dim SA, SDEC As Double
             Dim Track, Speed, Acc, Dec As Double
             Dim t1, t2, t3 As Double
@@ -582,7 +582,7 @@ Public Class TuningLoops
 
             mScope.T_VALUE.Value = p_SPEED.Value / 4
 
-            mScope.T_MODE.SelectedValue = 1
+            mScope.T_MODE.SelectedIndex = 1
             Dim SA, SDEC As Double
             Dim Track, Speed, Acc, Dec As Double
             Dim t1, t2, t3 As Double
