@@ -9,7 +9,7 @@ Partial Public Class MainForm
     ''' Writes Blocks blocks of 64 registers. Block i takes keys SrcAddress+64*i to
     ''' SrcAddress+64*i+63 and sends them to DestAddress+64*i. For example, with SrcAddress 0 and
     ''' DestAddress 512, block 2 sends keys 128..191 to registers 640..703. vOutput must hold at
-    ''' least 64 rows.
+    ''' least 64 values.
     ''' </summary>
     Private Sub Block_Save(ByVal Blocks As Integer, ByVal DestAddress As Integer, ByVal SrcAddress As Integer, ByRef Bar As ToolStripProgressBar, ByVal Keys As ArrayList, ByRef vOutput As Object, ByVal who As String)
         Dim i As Integer
@@ -21,7 +21,7 @@ Partial Public Class MainForm
                 Data = Keys(SrcAddress + 64 * i + j).value
                 ' Only the text before the first ";" is sent; the rest of the key value is
                 ' dropped.
-                vOutput(j, 0) = Data.Split(";")(0)
+                vOutput(j) = Data.Split(";")(0)
                 ' The bar moves one step per register, so its Maximum must leave room for
                 ' Blocks*64 steps or the Value setter throws.
                 Bar.Value += 1
