@@ -66,4 +66,101 @@ Public Class FileToolsTests
         IO.File.Delete(file)
     End Sub
 
+    <Fact>
+    Public Sub CommunicationParameters_ShowsAndSavesServoIni()
+        Drive()
+        Dim saved As String = File.ReadAllText("servo.ini")
+        Dim shown As String = ""
+        Try
+            Run(Sub(main)
+                    Answer(Sub(f)
+                               Dim d As CommunicationParameters = f
+                               shown = d.m_PORT.Text & " " & d.m_SPEED.Text
+                               d.m_SPEED.Text = "38400"
+                               d.OK_Button.PerformClick()
+                           End Sub)
+                    main.CommunicationParametersToolStripMenuItem.PerformClick()
+                End Sub)
+            Assert.Equal("5 19200", shown)
+            Dim value As String = ""
+            FindKey(New IniFile.IniFile("servo.ini", False).GetKeys("COMUNICATION"), "SPEED", value)
+            Assert.Equal("38400", value)
+        Finally
+            File.WriteAllText("servo.ini", saved)
+            myIniFile.ChangeValue("SPEED", "COMUNICATION", "19200")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FirmwareDownload_ChecksTheFileEntersTheBootLoaderAndTriesThePort()
+        Dim small As String = TempFile(".bin"), firmware As String = TempFile(".bin")
+        File.WriteAllBytes(small, New Byte(99) {})
+        Dim image(98303) As Byte
+        Text.Encoding.ASCII.GetBytes("x0x2x0x5x3x0x1").CopyTo(image, 2)
+        File.WriteAllBytes(firmware, image)
+        Dim refused As String = "", accepted As String = "", log As String = ""
+        Drive()
+        Run(Sub(main)
+                main.ConnectToolStripMenuItem1.PerformClick()
+                Answer(Sub(f) f.BeginInvoke(Sub()
+                                                Dim d As FirmwareDownload = f
+                                                Answer(Sub(o) Pick(o, small))
+                                                d.B_FILE.PerformClick()
+                                                refused = d.M_FILENAME.Text
+                                                ' Mono keeps one window per file dialog, and Ui answers a window once.
+                                                d.OpenFileDialog = New OpenFileDialog
+                                                Answer(Sub(o) Pick(o, firmware))
+                                                d.B_FILE.PerformClick()
+                                                accepted = d.M_FILENAME.Text & " " & d.l_fl.Text & " " & d.l_fw.Text
+                                                d.OK_Button.PerformClick()
+                                                WaitFor(Function() d.ListBox.Items.Count > 1)
+                                                log = String.Join("|", d.ListBox.Items.Cast(Of Object))
+                                                d.Cancel_Button.PerformClick()
+                                            End Sub))
+                main.FirmwareDownloadToolStripMenuItem.PerformClick()
+                Assert.Equal({"The file length is Not Correct!"}, Messages)
+                Assert.Equal("", refused)
+                Assert.Equal(firmware & " File Length: 98304 Firmware Version: 0205301", accepted)
+                Assert.Equal(1, StandInRegister(517))
+                Assert.Equal(0, m_CONNECTED)
+                Assert.Equal("Northwind Drives: Basic Pro User Interface [2.5] ", main.Text)
+                Assert.StartsWith("## Enter BOOT Loader|>> Unable to Open COM5 PORT", log)
+            End Sub)
+        File.Delete(small)
+        File.Delete(firmware)
+    End Sub
+
+    ' A register of the stand-in drive, read also while the link is closed.
+    Private Function StandInRegister(ByVal address As Integer) As Integer
+        Return GetType(MODBUSSERVERLib.ModbusSrv).GetField("m_Registers", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_srv)(address)
+    End Function
+
+    <Fact>
+    Public Sub IdentityData_ShowsAndWritesTheIdentityWithTheProductCodeFromHelp()
+        Drive(New Dictionary(Of Integer, Integer) From {{641, 4464}, {642, 1}, {645, 3}, {647, 1234}, {649, 10}})
+        Dim shown As String = "", code As String = ""
+        Run(Sub(main)
+                main.ConnectToolStripMenuItem1.PerformClick()
+                Answer(Sub(f) f.BeginInvoke(Sub()
+                                                Dim d As ServoSecrets = f
+                                                shown = String.Join(" ", d.m_vendorid.Text, d.m_productcode.Text, d.m_revnum.Text, d.m_serialnum.Text, d.m_DCBus_Offset.Text)
+                                                Answer(Sub(h)
+                                                           Dim p As ProductCodeHelp = h
+                                                           p.m_axisnum.SelectedIndex = 3
+                                                           p.m_voltage.SelectedIndex = 1
+                                                           p.m_current.SelectedIndex = 1
+                                                           p.m_options.SelectedIndex = 2
+                                                           p.OK_Button.PerformClick()
+                                                       End Sub)
+                                                d.Button1.PerformClick()
+                                                code = d.m_productcode.Text
+                                                d.OK_Button.PerformClick()
+                                            End Sub))
+                GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.S)})
+                Assert.Equal("70000 33620224 3 1234 10", shown)
+                Assert.Equal(CStr(4 * 16777216 + 2 * 65536 + 2 * 256 + 2), code)
+                Assert.Equal({4464, 1, 514, 1026, 3, 0, 1234, 0, 10, 0, 0}, Enumerable.Range(9980, 10).Select(AddressOf Register).Append(Register(539)))
+            End Sub)
+    End Sub
+
 End Class
