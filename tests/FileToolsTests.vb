@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 Public Class FileToolsTests
 
@@ -107,8 +106,6 @@ Public Class FileToolsTests
                                                 Answer(Sub(o) Pick(o, small))
                                                 d.B_FILE.PerformClick()
                                                 refused = d.M_FILENAME.Text
-                                                ' Mono keeps one window per file dialog, and Ui answers a window once.
-                                                d.OpenFileDialog = New OpenFileDialog
                                                 Answer(Sub(o) Pick(o, firmware))
                                                 d.B_FILE.PerformClick()
                                                 accepted = d.M_FILENAME.Text & " " & d.l_fl.Text & " " & d.l_fw.Text
@@ -121,7 +118,7 @@ Public Class FileToolsTests
                 Assert.Equal({"The file length is Not Correct!"}, Messages)
                 Assert.Equal("", refused)
                 Assert.Equal(firmware & " File Length: 98304 Firmware Version: 0205301", accepted)
-                Assert.Equal(1, StandInRegister(517))
+                Assert.Equal(1, Register(517))
                 Assert.Equal(0, m_CONNECTED)
                 Assert.Equal("Northwind Drives: Basic Pro User Interface [2.5] ", main.Text)
                 Assert.StartsWith("## Enter BOOT Loader|>> Unable to Open COM5 PORT", log)
@@ -129,11 +126,6 @@ Public Class FileToolsTests
         File.Delete(small)
         File.Delete(firmware)
     End Sub
-
-    ' A register of the stand-in drive, read also while the link is closed.
-    Private Function StandInRegister(ByVal address As Integer) As Integer
-        Return GetType(MODBUSSERVERLib.ModbusSrv).GetField("m_Registers", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_srv)(address)
-    End Function
 
     <Fact>
     Public Sub IdentityData_ShowsAndWritesTheIdentityWithTheProductCodeFromHelp()
@@ -156,7 +148,7 @@ Public Class FileToolsTests
                                                 code = d.m_productcode.Text
                                                 d.OK_Button.PerformClick()
                                             End Sub))
-                GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {New KeyEventArgs(Keys.Control Or Keys.Alt Or Keys.S)})
+                Press(main, Keys.Control Or Keys.Alt Or Keys.S)
                 Assert.Equal("70000 33620224 3 1234 10", shown)
                 Assert.Equal(CStr(4 * 16777216 + 2 * 65536 + 2 * 256 + 2), code)
                 Assert.Equal({4464, 1, 514, 1026, 3, 0, 1234, 0, 10, 0, 0}, Enumerable.Range(9980, 10).Select(AddressOf Register).Append(Register(539)))

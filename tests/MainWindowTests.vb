@@ -1,15 +1,4 @@
-Imports System.Reflection
-
 Public Class MainWindowTests
-
-    ' A register of the stand-in drive, also after the link is closed.
-    Private Function Kept(ByVal address As Integer) As Integer
-        Return GetType(MODBUSSERVERLib.ModbusSrv).GetField("m_Registers", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_srv)(address)
-    End Function
-
-    Private Sub Key(ByVal main As MainForm, ByVal keys As Keys)
-        main.GetType().GetMethod("MainForm_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {main, New KeyEventArgs(keys)})
-    End Sub
 
     <Fact>
     Public Sub Poll_ShowsTheAxesAndDisconnectsWhenTheLinkIsLost()
@@ -127,7 +116,7 @@ Public Class MainWindowTests
                 Answer(DialogResult.Yes)
                 main.ResetDriveToolStripMenuItem.PerformClick()
                 Assert.Equal({"Are you sure to Reset the Drive?"}, Messages)
-                Assert.Equal(1, Kept(516))
+                Assert.Equal(1, Register(516))
                 Assert.Equal(0, m_CONNECTED)
                 Assert.Empty(main.MdiChildren)
             End Sub)
@@ -152,7 +141,7 @@ Public Class MainWindowTests
                 Dim tops = Function() main.MdiChildren.Select(Function(f) f.Top).Distinct().Count()
                 main.CascadeToolStripMenuItem.PerformClick()
                 Assert.Equal(main.MdiChildren(0).Location + New Drawing.Size(22, 22), main.MdiChildren(1).Location)
-                Key(main, Keys.Control Or Keys.H)
+                Press(main, Keys.Control Or Keys.H)
                 Assert.Equal({1, 9}, {lefts(), tops()})
                 main.TileVerticalToolStripMenuItem.PerformClick()
                 Assert.Equal({9, 1}, {lefts(), tops()})

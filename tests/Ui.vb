@@ -116,11 +116,14 @@ Public Module Ui
         myIniFile.ChangeValue("PORT", "COMUNICATION", "5")
     End Sub
 
-    ''' <summary>A register of the connected drive.</summary>
+    ''' <summary>A register of the stand-in drive, also after the link is closed.</summary>
     Public Function Register(ByVal address As Integer) As Integer
-        Dim v As Object = Nothing
-        m_srv.ReadOutputRegisters(247, address, 1, v)
-        Return v(0)
+        Return GetType(MODBUSSERVERLib.ModbusSrv).GetField("m_Registers", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m_srv)(address)
     End Function
+
+    ''' <summary>A key pressed on the main window.</summary>
+    Public Sub Press(ByVal main As MainForm, ByVal keys As Keys)
+        GetType(Form).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {New KeyEventArgs(keys)})
+    End Sub
 
 End Module
