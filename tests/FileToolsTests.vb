@@ -15,6 +15,7 @@ Public Class FileToolsTests
     Private Sub SaveParameters(ByVal main As MainForm, ByVal file As String)
         main.ConnectToolStripMenuItem1.PerformClick()
         WaitFor(Function() Generic_Outputs(0) <> 0)
+        main.SFD1.InitialDirectory = Path.GetTempPath()
         Answer(Sub(f) Pick(f, file))
         main.SaveToFileToolStripMenuItem.PerformClick()
     End Sub
@@ -49,6 +50,7 @@ Public Class FileToolsTests
                 m_srv.PresetMultipleRegisters(247, 3, 1, New Object() {5})
                 m_srv.PresetMultipleRegisters(247, 141, 1, New Object() {1})
                 m_srv.PresetMultipleRegisters(247, 333, 1, New Object() {1})
+                main.OFD1.InitialDirectory = Path.GetTempPath()
                 Answer(Sub(f) Pick(f, file))
                 ' Axis #2 of the file into axis 1, axis #1 of the file into axis 2, and the generic block.
                 Answer(Sub(f)
@@ -103,6 +105,7 @@ Public Class FileToolsTests
                 main.ConnectToolStripMenuItem1.PerformClick()
                 Answer(Sub(f) f.BeginInvoke(Sub()
                                                 Dim d As FirmwareDownload = f
+                                                d.OpenFileDialog.InitialDirectory = Path.GetTempPath()
                                                 Answer(Sub(o) Pick(o, small))
                                                 d.B_FILE.PerformClick()
                                                 refused = d.M_FILENAME.Text

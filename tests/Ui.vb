@@ -33,32 +33,31 @@ Public Module Ui
     ''' <summary>Runs a test body on the UI thread with the main window shown, then closes it.</summary>
     Public Sub Run(ByVal body As Action(Of MainForm))
         Dim failure As ExceptionDispatchInfo = Nothing
-        Using done As New ManualResetEventSlim
-            Work.Add(Sub()
-                         Dim main As MainForm = Nothing
-                         Try
-                             Messages.Clear()
-                             Replies.Clear()
-                             If Watcher Is Nothing Then
-                                 Watcher = New System.Windows.Forms.Timer With {.Interval = 50}
-                                 AddHandler Watcher.Tick, AddressOf Watch
-                                 Watcher.Start()
-                             End If
-                             main = Global.BasicPROUI.My.MyProject.Forms.MainForm
-                             main.Show()
-                             body(main)
-                         Catch ex As Exception
-                             failure = ExceptionDispatchInfo.Capture(ex)
-                         Finally
-                             If main IsNot Nothing Then
-                                 main.Disconnect()
-                                 main.Close()
-                             End If
-                             done.Set()
-                         End Try
-                     End Sub)
-            done.Wait()
-        End Using
+        Dim done As New ManualResetEventSlim
+        Work.Add(Sub()
+                     Dim main As MainForm = Nothing
+                     Try
+                         Messages.Clear()
+                         Replies.Clear()
+                         If Watcher Is Nothing Then
+                             Watcher = New System.Windows.Forms.Timer With {.Interval = 50}
+                             AddHandler Watcher.Tick, AddressOf Watch
+                             Watcher.Start()
+                         End If
+                         main = Global.BasicPROUI.My.MyProject.Forms.MainForm
+                         main.Show()
+                         body(main)
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         If main IsNot Nothing Then
+                             main.Disconnect()
+                             main.Close()
+                         End If
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The program did not come back")
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
