@@ -635,9 +635,9 @@ Partial Public Class MainForm
                         End Select
                         MsgBox("Operation Completed!")
                         Progress_Bar.Value = 0
-                        Timer.Enabled = True
                     End If
                 End If
+                Timer.Enabled = True
 
             End If
 

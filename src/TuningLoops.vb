@@ -61,7 +61,7 @@ Public Class TuningLoops
             If mTick = 0 Then
                 mTick = 1
             End If
-            m_srv.ReadOutputRegisters(247, m_BaseAddress + 19, 2, mVal1)
+            m_srv.ReadOutputRegisters(247, m_BaseAddress + 20, 2, mVal1)
             ' The resolution is a 32-bit value held in two registers, low word first, and then
             ' multiplied by 4. For example, registers 1000 and 0 give 4000. It is the divisor of
             ' Track in the velocity and position profiles.

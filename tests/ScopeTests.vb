@@ -46,7 +46,7 @@ Public Class ScopeTests
 
     <Fact>
     Public Sub Tuning_VelocityApplyAndStart_RunThroughTheScope()
-        DriveWithSamples(New Dictionary(Of Integer, Integer) From {{136, 50}, {214, 40000}, {160, 3000}, {154, 30000}, {156, 30000}})
+        DriveWithSamples(New Dictionary(Of Integer, Integer) From {{136, 50}, {214, 40000}, {160, 3000}, {154, 30000}, {156, 30000}, {148, 0}, {149, 1}})
         Run(Sub(main)
                 main.ConnectToolStripMenuItem1.PerformClick()
                 main.TuningToolStripMenuItem1.PerformClick()
