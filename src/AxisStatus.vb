@@ -186,8 +186,7 @@ Public Class AxisStatus
             Case 1
 
 
-                m_srv.ReadOutputRegisters(247, 128, 2, valore) ' legge le variabili comandate
-                SelectMode(valore(0))
+                If m_srv.ReadOutputRegisters(247, 128, 2, valore) = 0 Then SelectMode(valore(0)) ' legge le variabili comandate
 
                 ' The fault word is shown in decimal and in hex.
                 m_faultreg.Text = Axis1_Outputs(1) & " - [0x" & Hex(Axis1_Outputs(1)) & "]"
@@ -201,8 +200,7 @@ Public Class AxisStatus
                 ' Shown against the bar's default 0 to 100 range, as the I2T [%] label implies.
                 m_I2T.Value = Axis1_Outputs(36)
             Case 2
-                m_srv.ReadOutputRegisters(247, 320, 2, valore) ' legge le variabili comandate
-                SelectMode(valore(0))
+                If m_srv.ReadOutputRegisters(247, 320, 2, valore) = 0 Then SelectMode(valore(0)) ' legge le variabili comandate
 
                 m_faultreg.Text = Axis2_Outputs(1) & " - [0x" & Hex(Axis2_Outputs(1)) & "]"
                 m_fault_text.Text = FillFaultText(Axis2_Outputs(1))
@@ -351,7 +349,7 @@ Public Class AxisStatus
     ''' </summary>
     Private Sub m_ControlMode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_ControlMode.SelectedIndexChanged
         ' scegliere fra corrente e velocita' assolute e relative
-        Dim valore As Object = CType(0, VariantType)
+        Dim valore As Object = New Object(1) {}
         Dim mode As ModeInfo
 
         If m_CONNECTED Then

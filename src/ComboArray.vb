@@ -42,6 +42,7 @@ Public Class ComboArray
     Public Sub Remove()
         If Count > 0 Then
             HostForm.Controls.Remove(ComboBox(Count - 1))
+            ComboBox(Count - 1).Dispose()
             List.RemoveAt(Count - 1)
         End If
     End Sub

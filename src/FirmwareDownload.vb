@@ -49,9 +49,12 @@ Public Class FirmwareDownload
                 MainForm.Disconnect()
                 Threading.Thread.Sleep(2000)
             End If
-            ' A thread that has finished cannot be restarted, so a new one is created.
-            If Not t.IsAlive Then t = New Thread(AddressOf ThreadDWL)
-            t.Start()
+            ' A thread that has finished cannot be restarted, so a new one is created. While a
+            ' download runs, another click starts nothing.
+            If Not t.IsAlive Then
+                t = New Thread(AddressOf ThreadDWL)
+                t.Start()
+            End If
         Else
             MsgBox("The Firmware File Doesn't Exist")
         End If
@@ -172,7 +175,7 @@ Public Class FirmwareDownload
             ThreadBuffer = ">> "
             Me.Invoke(UpdateFormDelegate3)
 
-            Dim FF As New FileStream(M_FILENAME.Text, FileMode.Open)
+            Dim FF As New FileStream(M_FILENAME.Text, FileMode.Open, FileAccess.Read)
             Dim temp(FF.Length - 1) As Byte
             FF.Read(temp, 0, FF.Length)
             ' For 98304 bytes this gives blocks 0 to 3071; block 3071 covers bytes 98272 to 98303.
@@ -180,12 +183,14 @@ Public Class FirmwareDownload
                 I_Progress = SerialI
                 Me.Invoke(UpdateFormDelegate4)
                 Try
-                    ' A failed block is logged and the loop moves on to the next block.
+                    ' A failed block is logged and the download stops.
                     SerialPort.Write(temp, SerialI * 32, 32)
                     Threading.Thread.Sleep(1)
                 Catch ex As Exception
                     ThreadBuffer = "##  Write Error [" & SerialI & "]: " & ex.Message
                     Me.Invoke(UpdateFormDelegate3)
+                    FF.Close()
+                    GoTo ENDT
                 End Try
             Next
             FF.Close()
@@ -226,13 +231,13 @@ ENDT:
         Dim result As DialogResult
         result = OpenFileDialog.ShowDialog()
         If result = Windows.Forms.DialogResult.OK Then
-            Dim FF As New FileStream(OpenFileDialog.FileName, FileMode.Open)
+            Dim FF As New FileStream(OpenFileDialog.FileName, FileMode.Open, FileAccess.Read)
             Dim temp(FF.Length - 1) As Byte
             FF.Read(temp, 0, FF.Length)
-            M_Progress.Minimum = 0
-            ' For 98304 bytes the maximum is 98304 / 32 - 1 = 3071, the last block index.
-            M_Progress.Maximum = (FF.Length / 32) - 1
             If FF.Length = 98304 Then
+                M_Progress.Minimum = 0
+                ' For 98304 bytes the maximum is 98304 / 32 - 1 = 3071, the last block index.
+                M_Progress.Maximum = (FF.Length / 32) - 1
                 l_fl.Text = "File Length: " & FF.Length
                 ' The version is taken from every other byte, offsets 3 to 15.
                 l_fw.Text = "Firmware Version: " & Chr(temp(3)) & Chr(temp(5)) & Chr(temp(7)) & Chr(temp(9)) & Chr(temp(11)) & Chr(temp(13)) & Chr(temp(15))

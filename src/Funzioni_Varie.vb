@@ -294,7 +294,7 @@ Module Funzioni_Varie
     End Function
 
     Public Function UnsignedFromValue(ByVal High As Integer, ByVal Low As Integer) As Long
-        UnsignedFromValue = High * 65536 + Low
+        UnsignedFromValue = CLng(High) * 65536 + Low
     End Function
 
     Public Function GetHVal(ByVal Value As Long) As Integer

@@ -148,7 +148,7 @@ Public Class GenericInput
 
     Private Sub DataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellValueChanged
 
-        Dim Data As Object = VariantType.Empty
+        Dim Data As Object = New Object(1) {}
         Dim lLo, lHi, vLong As Long
 
         ' IsDataLoaded stays False until Load finishes, so filling the grid during Load does not
@@ -157,7 +157,7 @@ Public Class GenericInput
 
             If m_CONNECTED Then
                 ' Data(0) and Data(1) are overwritten below before any write, so the values read
-                ' here are not sent.
+                ' here are not sent, and a failed read leaves the two empty elements.
                 m_srv.ReadOutputRegisters(247, 0, 2, Data)
             End If
 
@@ -230,7 +230,9 @@ Public Class GenericInput
 
             If result = 0 Then
 
-                For count = 0 To m_I
+                ' Writes are suppressed while the refreshed values are put into the cells.
+                IsDataLoaded = False
+                For count = 0 To m_I - 1
 
                     If aSize(count) = 0 Then
 
@@ -261,6 +263,7 @@ Public Class GenericInput
                     End If
 
                 Next
+                IsDataLoaded = True
 
             End If
 

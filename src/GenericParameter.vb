@@ -144,6 +144,8 @@ Public Class GenericParameter
 
         buffer = localVariantType
         If e.Control And e.KeyCode = Keys.U Then
+            ' Writes are suppressed while the refreshed values are put into the cells.
+            IsDataLoaded = False
             For i = 0 To m_num - 1
                 If m_CONNECTED <> 0 Then m_srv.ReadOutputRegisters(247, m_address + i * m_size, m_size, buffer, VariantType.Long)
                 For j = 0 To m_size - 1
@@ -164,6 +166,7 @@ Public Class GenericParameter
                     End Select
                 Next
             Next
+            IsDataLoaded = True
         End If
 
     End Sub
@@ -172,11 +175,11 @@ Public Class GenericParameter
         On Error Resume Next
         If e.ColumnIndex = 1 Then
             If IsNumeric(e.FormattedValue) Then
-                Dim Value As Long
+                Dim Value As Double
                 Dim Max As Long
                 Dim Min As Long
 
-                Value = Convert.ToInt64(e.FormattedValue)
+                Value = Convert.ToDouble(e.FormattedValue)
                 Max = Me.aMax(e.RowIndex)
                 Min = Me.aMin(e.RowIndex)
 
@@ -191,7 +194,8 @@ Public Class GenericParameter
                     e.Cancel = False
                 End If
 
-            Else
+                ' Hex rows show "0x..." text, which is not numeric and is let through unwritten.
+            ElseIf aType(e.RowIndex) <> 2 Then
                 Me.DataGridView.Rows(e.RowIndex).ErrorText = "Non Numeric Value"
                 e.Cancel = True
             End If

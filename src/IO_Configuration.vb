@@ -5,13 +5,12 @@ Public Class IO_Configuration
 
         Dim l_ret As Integer
         Dim l_variant As Object
-        l_variant = VariantType.Empty
+        l_variant = New Object(&H1B) {}
 
 
         'Read Multiple Registers MODBUS
         If (m_CONNECTED <> 0) Then
-            ' Every element this read returns is overwritten below, so the read supplies the
-            ' 28-element array rather than its values.
+            ' Every element this read returns is overwritten below, so its values are not used.
             l_ret = m_srv.ReadOutputRegisters(247, &H14, &H1C, l_variant, VariantType.Long)
         End If
 
@@ -489,7 +488,7 @@ Public Class IO_Configuration
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim l_ret As Integer
         Dim l_variant As Object
-        l_variant = VariantType.Empty
+        l_variant = New Object(&H1B) {}
 
 
         'Read Multiple Registers MODBUS

@@ -47,6 +47,7 @@ Partial Public Class MainForm
             nret = m_srv.ReadOutputRegisters(247, 0, 64, CheckParam, Microsoft.VisualBasic.VariantType.Long)
             If nret < 0 Then
                 MsgBox("Unable to connect, Check the communication Parameters")
+                m_srv.CloseConnection()
                 Exit Sub
             End If
             m_CONNECTED = True

@@ -81,6 +81,11 @@ Partial Public Class MainForm
             PBar.Value = 0
             For i = 0 To 8 - 1
                 If m_CONNECTED Then RetLong = m_srv.ReadOutputRegisters(247, Tmp + (i * NReg), NReg, Value, vbLong)
+                ' A failed read ends the save before the file is written.
+                If RetLong < 0 Then
+                    MsgBox("Error while reading Param Block # " & CStr(i))
+                    Exit Sub
+                End If
                 For j = 0 To NReg - 1
                     Str = Value(j)
                     ' Str_e drops by one for each extra digit in the key, so the key plus the

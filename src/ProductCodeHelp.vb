@@ -52,7 +52,7 @@ Public Class ProductCodeHelp
         Me.m_current.Items.Clear()
         Me.m_current.Items.Add(New Funzioni_Varie.ListInfo("5 A", 1))
         Me.m_current.Items.Add(New Funzioni_Varie.ListInfo("10 A", 2))
-        Me.m_current.Items.Add(New Funzioni_Varie.ListInfo("25 A", 2))
+        Me.m_current.Items.Add(New Funzioni_Varie.ListInfo("25 A", 3))
         Me.m_current.SelectedIndex = 0
         Me.m_options.Items.Clear()
         Me.m_options.Items.Add(New Funzioni_Varie.ListInfo("No Option", 0))

@@ -508,171 +508,174 @@ Public Class Scope
 
         Timer.Enabled = False
 
-        For id = 0 To 7
+        ' Whatever ends the download, both timers run again.
+        Try
+            For id = 0 To 7
 
-            Dim keystr As String = "S" & ValueArray(id).SelectedIndex
-            Dim Ris As String = ""
+                Dim keystr As String = "S" & ValueArray(id).SelectedIndex
+                Dim Ris As String = ""
 
-            ' When the key is missing, the fields of the previous trace are used.
-            If FindKey(Keys, keystr, Ris) = 1 Then
-                mA_mVA = Split(Ris, ";")
-            End If
-
-            raw = Val(mA_mVA(2))
-
-            If raw = 0 Then raw = 1
-
-            Dim tipo As Integer
-            tipo = 0
-
-            tipo = CInt(mA_mVA(5))
-
-            Select Case mA_mVA(4)
-
-                Case 0 ' NO TRANDUCER
-                    raw_2 = 1
-                    raw_3 = 1
-                    raw_1 = 1
-                    raw_4 = 1
-
-                Case 1 ' SG TRANDUCER
-
-                    If m_CONNECTED <> 0 Then
-                        m_srv.ReadOutputRegisters(247, 232, 12, registers2, VariantType.Long)
-                        raw_1 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
-                        raw_2 = Build32(registers2(4), registers2(5)) / Build32(registers2(6), registers2(7))
-                        raw_3 = Build32(registers2(8), registers2(9)) / Build32(registers2(10), registers2(11))
-
-                        m_srv.ReadOutputRegisters(247, 218, 4, registers2, VariantType.Long)
-                        raw_4 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
-                    End If
-
-                Case 2 ' 4x20
-
-                    If m_CONNECTED <> 0 Then
-                        m_srv.ReadOutputRegisters(247, 424, 12, registers2, VariantType.Long)
-                        raw_1 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
-                        raw_2 = Build32(registers2(4), registers2(5)) / Build32(registers2(6), registers2(7))
-                        raw_3 = Build32(registers2(8), registers2(9)) / Build32(registers2(10), registers2(11))
-
-                        m_srv.ReadOutputRegisters(247, 410, 4, registers2, VariantType.Long)
-                        raw_4 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
-                    End If
-
-            End Select
-
-            Select Case tipo
-
-                Case 0
-                Case 1
-                    raw = raw * raw_1
-                Case 2
-                    raw = raw * raw_2 * mRes
-                Case 3
-                    raw = raw * raw_3 * mRes
-                Case 4
-                    raw = raw * raw_4
-
-            End Select
-
-
-            For i = 1 To 2 * regPerBlock
-
-                If (m_CONNECTED <> 0) Then
-
-                    errcode = 1
-                    try_ = 0
-                    Do Until (errcode = 0) Or (try_ = 10)
-                        try_ = try_ + 1
-                        ' Trace id occupies 2*cycles registers starting at 2000 + 2*cycles*id,
-                        ' with a low and a high word per sample. They are read 64 registers (32
-                        ' samples) at a time. Example: 1024 cycles put trace 1 at 4048 and take 32
-                        ' blocks per trace.
-                        errcode = m_srv.ReadOutputRegisters(247, 2000 + 2 * cycles * id + 64 * (i - 1), 64, registers3, VariantType.Long)
-                    Loop
-
-                    ' After ten failed attempts, the label shows the start address of that block,
-                    ' and the loop continues with the next block.
-                    If errcode <> 0 Then
-                        Me.m_modus_err.Text = "Error on Modbus [" & Hex(errcode) & "]  ADDR: " & (2000 + 2 * cycles * id + 64 * (i - 1))
-                    End If
+                ' When the key is missing, the fields of the previous trace are used.
+                If FindKey(Keys, keystr, Ris) = 1 Then
+                    mA_mVA = Split(Ris, ";")
                 End If
 
-                For j = 0 To 31
-                    Dim lency As Long
-                    ' The sample is the low word plus the high word times 65536. Field 3 equal to
-                    ' 1 passes it through SignedValueLong; otherwise it stays unsigned. Either way
-                    ' it is divided by the signal's scale.
-                    lency = Convert.ToInt64(registers3(2 * j) + registers3(2 * j + 1) * 65536)
-                    If Val(mA_mVA(3)) = 1 Then
-                        mymatrix(cycles * id + (i - 1) * 32 + j) = SignedValueLong(lency) / raw
-                    Else
-                        mymatrix(cycles * id + (i - 1) * 32 + j) = lency / raw
+                raw = Val(mA_mVA(2))
+
+                If raw = 0 Then raw = 1
+
+                Dim tipo As Integer
+                tipo = 0
+
+                tipo = CInt(mA_mVA(5))
+
+                Select Case mA_mVA(4)
+
+                    Case 0 ' NO TRANDUCER
+                        raw_2 = 1
+                        raw_3 = 1
+                        raw_1 = 1
+                        raw_4 = 1
+
+                    Case 1 ' SG TRANDUCER
+
+                        If m_CONNECTED <> 0 Then
+                            m_srv.ReadOutputRegisters(247, 232, 12, registers2, VariantType.Long)
+                            raw_1 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
+                            raw_2 = Build32(registers2(4), registers2(5)) / Build32(registers2(6), registers2(7))
+                            raw_3 = Build32(registers2(8), registers2(9)) / Build32(registers2(10), registers2(11))
+
+                            m_srv.ReadOutputRegisters(247, 218, 4, registers2, VariantType.Long)
+                            raw_4 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
+                        End If
+
+                    Case 2 ' 4x20
+
+                        If m_CONNECTED <> 0 Then
+                            m_srv.ReadOutputRegisters(247, 424, 12, registers2, VariantType.Long)
+                            raw_1 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
+                            raw_2 = Build32(registers2(4), registers2(5)) / Build32(registers2(6), registers2(7))
+                            raw_3 = Build32(registers2(8), registers2(9)) / Build32(registers2(10), registers2(11))
+
+                            m_srv.ReadOutputRegisters(247, 410, 4, registers2, VariantType.Long)
+                            raw_4 = Build32(registers2(0), registers2(1)) / Build32(registers2(2), registers2(3))
+                        End If
+
+                End Select
+
+                Select Case tipo
+
+                    Case 0
+                    Case 1
+                        raw = raw * raw_1
+                    Case 2
+                        raw = raw * raw_2 * mRes
+                    Case 3
+                        raw = raw * raw_3 * mRes
+                    Case 4
+                        raw = raw * raw_4
+
+                End Select
+
+
+                For i = 1 To 2 * regPerBlock
+
+                    If (m_CONNECTED <> 0) Then
+
+                        errcode = 1
+                        try_ = 0
+                        Do Until (errcode = 0) Or (try_ = 10)
+                            try_ = try_ + 1
+                            ' Trace id occupies 2*cycles registers starting at 2000 + 2*cycles*id,
+                            ' with a low and a high word per sample. They are read 64 registers (32
+                            ' samples) at a time. Example: 1024 cycles put trace 1 at 4048 and take 32
+                            ' blocks per trace.
+                            errcode = m_srv.ReadOutputRegisters(247, 2000 + 2 * cycles * id + 64 * (i - 1), 64, registers3, VariantType.Long)
+                        Loop
+
+                        ' After ten failed attempts, the label shows the start address of that block,
+                        ' and the loop continues with the next block.
+                        If errcode <> 0 Then
+                            Me.m_modus_err.Text = "Error on Modbus [" & Hex(errcode) & "]  ADDR: " & (2000 + 2 * cycles * id + 64 * (i - 1))
+                        End If
                     End If
-                Next j
 
-                ' Progress advances once per trace, 0 to 7, matching the Maximum of 7 set above.
-                ProgressBar.Value = id
+                    For j = 0 To 31
+                        Dim lency As Long
+                        ' The sample is the low word plus the high word times 65536. Field 3 equal to
+                        ' 1 passes it through SignedValueLong; otherwise it stays unsigned. Either way
+                        ' it is divided by the signal's scale.
+                        lency = Convert.ToInt64(registers3(2 * j) + registers3(2 * j + 1) * 65536)
+                        If Val(mA_mVA(3)) = 1 Then
+                            mymatrix(cycles * id + (i - 1) * 32 + j) = SignedValueLong(lency) / raw
+                        Else
+                            mymatrix(cycles * id + (i - 1) * 32 + j) = lency / raw
+                        End If
+                    Next j
 
-            Next i
-        Next
+                    ' Progress advances once per trace, 0 to 7, matching the Maximum of 7 set above.
+                    ProgressBar.Value = id
 
-        Dim p As String
+                Next i
+            Next
 
-        p = Trim(System.Reflection.Assembly.GetExecutingAssembly().Location)
-        p = System.IO.Path.GetDirectoryName(p)
+            Dim p As String
 
-        objWriter = System.IO.File.CreateText(System.IO.Path.Combine(p, "BSCOPE.GRF"))
+            p = Trim(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            p = System.IO.Path.GetDirectoryName(p)
 
-        ' File layout: the sample period (register 1993 times register 1995 + 1), then samples per
-        ' trace, then three blocks of eight lines (signal, 1-based channel, enable), two zero
-        ' lines, then all samples trace by trace.
-        objWriter.WriteLine(registers1(3) * (registers1(5) + 1))
-        objWriter.WriteLine(cycles)
+            objWriter = System.IO.File.CreateText(System.IO.Path.Combine(p, "BSCOPE.GRF"))
 
-        For id = 0 To 7
-            ' Signal index 0 marks an unused trace, which gets -1 in its signal, channel and
-            ' enable lines.
-            If ValueArray(id).SelectedIndex = 0 Then
-                objWriter.WriteLine("-1")
-            Else
-                objWriter.WriteLine(ValueArray(id).SelectedIndex)
-            End If
-        Next id
+            ' File layout: the sample period (register 1993 times register 1995 + 1), then samples per
+            ' trace, then three blocks of eight lines (signal, 1-based channel, enable), two zero
+            ' lines, then all samples trace by trace.
+            objWriter.WriteLine(registers1(3) * (registers1(5) + 1))
+            objWriter.WriteLine(cycles)
 
-        For id = 0 To 7
-            If ValueArray(id).SelectedIndex = 0 Then
-                objWriter.WriteLine("-1")
-            Else
-                objWriter.WriteLine(ChannelArray(id).SelectedIndex + 1)
-            End If
-        Next id
+            For id = 0 To 7
+                ' Signal index 0 marks an unused trace, which gets -1 in its signal, channel and
+                ' enable lines.
+                If ValueArray(id).SelectedIndex = 0 Then
+                    objWriter.WriteLine("-1")
+                Else
+                    objWriter.WriteLine(ValueArray(id).SelectedIndex)
+                End If
+            Next id
 
-        For id = 0 To 7
-            If ValueArray(id).SelectedIndex = 0 Then
-                objWriter.WriteLine("-1")
-            Else
-                objWriter.WriteLine("1")
-            End If
-        Next id
+            For id = 0 To 7
+                If ValueArray(id).SelectedIndex = 0 Then
+                    objWriter.WriteLine("-1")
+                Else
+                    objWriter.WriteLine(ChannelArray(id).SelectedIndex + 1)
+                End If
+            Next id
 
-        objWriter.WriteLine("0")
-        objWriter.WriteLine("0")
+            For id = 0 To 7
+                If ValueArray(id).SelectedIndex = 0 Then
+                    objWriter.WriteLine("-1")
+                Else
+                    objWriter.WriteLine("1")
+                End If
+            Next id
 
-        For id = 0 To cycles * 8 - 1
+            objWriter.WriteLine("0")
+            objWriter.WriteLine("0")
 
-            Dim s As String
-            s = Str(mymatrix(id))
-            s = Replace(s, ",", ".")
-            objWriter.WriteLine(s)
+            For id = 0 To cycles * 8 - 1
 
-        Next id
+                Dim s As String
+                s = Str(mymatrix(id))
+                s = Replace(s, ",", ".")
+                objWriter.WriteLine(s)
 
-        objWriter.Close()
+            Next id
 
-        MainForm.Timer.Enabled = True
+            objWriter.Close()
+        Finally
+            MainForm.Timer.Enabled = True
 
-        Timer.Enabled = True
+            Timer.Enabled = True
+        End Try
 
         ' The viewer starts here only when connected; Button3_Click_1 starts it unconditionally.
         If m_CONNECTED <> 0 Then mypr = Process.Start("Scope.exe", "LOAD")

@@ -28,41 +28,48 @@ Public Class ServoSecrets
 
             m_srv.PresetSingleRegister(247, 539, m_interval_array(0))
 
-            ' The value is split into the low word first, then the high word: 70000 gives 4464 and
-            ' 1. Values read from 641..649 are written back to 9980..9988.
-            m_interval_array(0) = CLng(Me.m_vendorid.Text) And 65535
-            m_interval_array(1) = (CLng(Me.m_vendorid.Text) And &HFFFF0000) >> 16
+            Try
+                ' The value is split into the low word first, then the high word: 70000 gives 4464 and
+                ' 1. Values read from 641..649 are written back to 9980..9988.
+                m_interval_array(0) = CLng(Me.m_vendorid.Text) And 65535
+                m_interval_array(1) = (CLng(Me.m_vendorid.Text) And &HFFFF0000) >> 16
 
-            m_srv.PresetMultipleRegisters(247, 9980, 2, m_interval_array)
+                m_srv.PresetMultipleRegisters(247, 9980, 2, m_interval_array)
 
 
-            '' Vendor Product Code
-            m_interval_array(0) = CLng(Me.m_productcode.Text) And 65535
-            m_interval_array(1) = (CLng(Me.m_productcode.Text) And &HFFFF0000) >> 16
+                '' Vendor Product Code
+                m_interval_array(0) = CLng(Me.m_productcode.Text) And 65535
+                m_interval_array(1) = (CLng(Me.m_productcode.Text) And &HFFFF0000) >> 16
 
-            m_srv.PresetMultipleRegisters(247, 9982, 2, m_interval_array)
+                m_srv.PresetMultipleRegisters(247, 9982, 2, m_interval_array)
 
-            '' Revision Number
-            m_interval_array(0) = CLng(Me.m_revnum.Text) And 65535
-            m_interval_array(1) = (CLng(Me.m_revnum.Text) And &HFFFF0000) >> 16
+                '' Revision Number
+                m_interval_array(0) = CLng(Me.m_revnum.Text) And 65535
+                m_interval_array(1) = (CLng(Me.m_revnum.Text) And &HFFFF0000) >> 16
 
-            m_srv.PresetMultipleRegisters(247, 9984, 2, m_interval_array)
+                m_srv.PresetMultipleRegisters(247, 9984, 2, m_interval_array)
 
-            '' Serial Number
-            m_interval_array(0) = CLng(Me.m_serialnum.Text) And 65535
-            m_interval_array(1) = (CLng(Me.m_serialnum.Text) And &HFFFF0000) >> 16
+                '' Serial Number
+                m_interval_array(0) = CLng(Me.m_serialnum.Text) And 65535
+                m_interval_array(1) = (CLng(Me.m_serialnum.Text) And &HFFFF0000) >> 16
 
-            m_srv.PresetMultipleRegisters(247, 9986, 2, m_interval_array)
+                m_srv.PresetMultipleRegisters(247, 9986, 2, m_interval_array)
 
-            '' DCBus offset
-            m_interval_array(0) = CLng(Me.m_DCBus_Offset.Text) And 65535
-            m_interval_array(1) = (CLng(Me.m_DCBus_Offset.Text) And &HFFFF0000) >> 16
+                '' DCBus offset
+                m_interval_array(0) = CLng(Me.m_DCBus_Offset.Text) And 65535
+                m_interval_array(1) = (CLng(Me.m_DCBus_Offset.Text) And &HFFFF0000) >> 16
 
-            m_srv.PresetMultipleRegisters(247, 9988, 2, m_interval_array)
+                m_srv.PresetMultipleRegisters(247, 9988, 2, m_interval_array)
 
-            m_interval_array(0) = 0
+            Catch ex As InvalidCastException
+                ' A field that is empty or not a number keeps the dialog open.
+                MsgBox(ex.Message)
+                Exit Sub
+            Finally
+                m_interval_array(0) = 0
 
-            m_srv.PresetSingleRegister(247, 539, m_interval_array(0))
+                m_srv.PresetSingleRegister(247, 539, m_interval_array(0))
+            End Try
 
         End If
 

@@ -11,6 +11,8 @@ Public Class TuningCurrent
     Dim ControlModeBackup As Integer
 
     Private Sub TuningCurrent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A value the control refuses is skipped, so the control mode is still backed up.
+        On Error Resume Next
         Dim l_Buffer As Object = New VariantType
 
         AxisNum = 1
@@ -31,7 +33,7 @@ Public Class TuningCurrent
             m_srv.ReadOutputRegisters(247, ParametersAddress + 71, 3, l_Buffer, VariantType.Long)
             ' Setting Value raises ValueChanged, so each loaded value is also written back to the
             ' drive. A value outside the control's Minimum and Maximum, such as a frequency below
-            ' 50 or a delay above 25, makes NumericUpDown throw.
+            ' 50 or a delay above 25, makes NumericUpDown throw, and that control keeps its value.
             m_FREQUENCY.Value = l_Buffer(0)
             m_DELAY.Value = l_Buffer(1)
             M_DUTY.Value = l_Buffer(2)

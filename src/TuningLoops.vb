@@ -416,6 +416,11 @@ Public Class TuningLoops
             MsgBox("Another Tuning Process is Running")
             Exit Sub
         End If
+        ' The profile time below divides by speed, acc and dec.
+        If v_AUTOSCOPE.Checked And (v_SPEED.Value = 0 Or v_ACC.Value = 0 Or v_DEC.Value = 0) Then
+            MsgBox("Speed, Acceleration and Deceleration must not be 0!")
+            Exit Sub
+        End If
         mStart = True
         '--------------------------------------- 
         mMode = -3
@@ -479,8 +484,8 @@ Public Class TuningLoops
             Speed = CDbl(v_SPEED.Value * 6.28 / 60)
             Acc = CDbl(v_ACC.Value * 6.28 / 60)
             Dec = CDbl(v_DEC.Value * 6.28 / 60)
-            ' A speed, acc or dec of 0 makes these Double divisions give Infinity or NaN, and the
-            ' CInt below then throws.
+            ' Start refuses a speed, acc or dec of 0, which would make these Double divisions give
+            ' Infinity or NaN and the CInt below throw.
             t1 = Speed / Acc
             t3 = Speed / Dec
             SA = 0.5 * Acc * t1 * t1
@@ -532,6 +537,11 @@ Public Class TuningLoops
 
         If mStart Then
             MsgBox("Another Tuning Process is Running")
+            Exit Sub
+        End If
+        ' The profile time below divides by speed, acc and dec.
+        If p_AUTOSCOPE.Checked And (p_SPEED.Value = 0 Or p_ACC.Value = 0 Or p_DEC.Value = 0) Then
+            MsgBox("Speed, Acceleration and Deceleration must not be 0!")
             Exit Sub
         End If
         mStart = True

@@ -60,6 +60,12 @@ Public Class AxisTests
                     f.b_disable.PerformClick()
                     Assert.Equal(0, Register(546 + i))
                 Next
+                ' A read that fails leaves the windows running: the tick and a mode choice go on.
+                main.Timer.Enabled = False
+                m_srv.CloseConnection()
+                forms(0).m_ControlMode.SelectedIndex = 1
+                Pump(2100)
+                Assert.Equal(1, forms(0).m_ControlMode.SelectedIndex)
             End Sub)
     End Sub
 

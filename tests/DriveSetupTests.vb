@@ -35,14 +35,14 @@ Public Class DriveSetupTests
 
     <Fact>
     Public Sub ConversionFactor_ShowsAndAppliesAxis1()
-        Drive(New Dictionary(Of Integer, Integer) From {{236, 34464}, {237, 1}})
+        Drive(New Dictionary(Of Integer, Integer) From {{232, 0}, {233, 32768}, {236, 34464}, {237, 1}})
         Run(Sub(main)
                 main.ConnectToolStripMenuItem1.PerformClick()
                 Dim f = Opened(Of Axis_ConversionFactor)(main, main.ConversionFactorToolStripMenuItem)
-                Assert.Equal(100000D, f.V_NUM.Value)
+                Assert.Equal({2147483648D, 100000D}, {f.P_NUM.Value, f.V_NUM.Value})
                 f.A_DIV.Value = 3 * 65536 + 5
                 f.MB_APPLY.PerformClick()
-                Assert.Equal({1, 0, 1, 0, 34464, 1, 1, 0, 1, 0, 5, 3}, Enumerable.Range(232, 12).Select(AddressOf Register))
+                Assert.Equal({0, 32768, 1, 0, 34464, 1, 1, 0, 1, 0, 5, 3}, Enumerable.Range(232, 12).Select(AddressOf Register))
             End Sub)
     End Sub
 
@@ -76,6 +76,9 @@ Public Class DriveSetupTests
                 Dim o = Opened(Of GenericOutput)(main, main.OutputToolStripMenuItem)
                 Assert.Equal("Axis #2 Outputs", o.Text)
                 Assert.True(WaitFor(Function() Equals(o.DataGridView.Rows(4).Cells(1).Value, 1.0)))
+                main.Timer.Enabled = False
+                m_srv.CloseConnection()
+                Assert.True(Edit(i.DataGridView, 2, "6")) ' a failed read does not stop the edit
             End Sub)
     End Sub
 
@@ -185,6 +188,13 @@ Public Class DriveSetupTests
                 f.m_polarity_O1.SelectedIndex = 1
                 f.OK_Button.PerformClick()
                 Assert.Equal(1, Register(44))
+                Assert.DoesNotContain(f, main.MdiChildren)
+                ' Apply and OK after a failed read: the dialog still closes.
+                f = Opened(Of IO_Configuration)(main, main.DigitalIOConfigurationToolStripMenuItem)
+                main.Timer.Enabled = False
+                m_srv.CloseConnection()
+                f.Button1.PerformClick()
+                f.OK_Button.PerformClick()
                 Assert.DoesNotContain(f, main.MdiChildren)
             End Sub)
     End Sub

@@ -37,6 +37,14 @@ Public Class FileToolsTests
                 FindKey(ini.GetKeys("INFO"), "Firmware", value)
                 Assert.Equal("2053", value)
                 Assert.Equal({"Operation Completed"}, Messages)
+                ' A failed read stops the save before the file is written.
+                main.Timer.Enabled = False
+                m_srv.CloseConnection()
+                Dim other As String = TempFile(".prm")
+                Answer(Sub(f) Pick(f, other))
+                main.SaveToFileToolStripMenuItem.PerformClick()
+                Assert.Equal("Error while reading Param Block # 0", Messages.Last())
+                Assert.False(IO.File.Exists(other))
             End Sub)
         IO.File.Delete(file)
     End Sub
@@ -106,6 +114,7 @@ Public Class FileToolsTests
         Drive()
         Run(Sub(main)
                 main.ConnectToolStripMenuItem1.PerformClick()
+                Dim reader As New FileStream(firmware, FileMode.Open, FileAccess.Read, FileShare.Read) ' another program reads it too
                 Answer(Sub(f) f.BeginInvoke(Sub()
                                                 Dim d As FirmwareDownload = f
                                                 d.OpenFileDialog.InitialDirectory = Path.GetTempPath()
@@ -116,6 +125,7 @@ Public Class FileToolsTests
                                                 d.B_FILE.PerformClick()
                                                 accepted = d.M_FILENAME.Text & " " & d.l_fl.Text & " " & d.l_fw.Text
                                                 d.OK_Button.PerformClick()
+                                                d.OK_Button.PerformClick() ' while the download runs
                                                 WaitFor(Function() d.ListBox.Items.Count > 1)
                                                 log = String.Join("|", d.ListBox.Items.Cast(Of Object))
                                                 d.Cancel_Button.PerformClick()
@@ -128,6 +138,7 @@ Public Class FileToolsTests
                 Assert.Equal(0, m_CONNECTED)
                 Assert.Equal("Northwind Drives: Basic Pro User Interface [2.5] ", main.Text)
                 Assert.StartsWith("## Enter BOOT Loader|>> Unable to Open COM5 PORT", log)
+                reader.Close()
             End Sub)
         File.Delete(small)
         File.Delete(firmware)
@@ -146,7 +157,7 @@ Public Class FileToolsTests
                                                            Dim p As ProductCodeHelp = h
                                                            p.m_axisnum.SelectedIndex = 3
                                                            p.m_voltage.SelectedIndex = 1
-                                                           p.m_current.SelectedIndex = 1
+                                                           p.m_current.SelectedIndex = 2
                                                            p.m_options.SelectedIndex = 2
                                                            p.OK_Button.PerformClick()
                                                        End Sub)
@@ -156,8 +167,22 @@ Public Class FileToolsTests
                                             End Sub))
                 Press(main, Keys.Control Or Keys.Alt Or Keys.S)
                 Assert.Equal("70000 33620224 3 1234 10", shown)
-                Assert.Equal(CStr(4 * 16777216 + 2 * 65536 + 2 * 256 + 2), code)
-                Assert.Equal({4464, 1, 514, 1026, 3, 0, 1234, 0, 10, 0, 0}, Enumerable.Range(9980, 10).Select(AddressOf Register).Append(Register(539)))
+                Assert.Equal(CStr(4 * 16777216 + 2 * 65536 + 3 * 256 + 2), code)
+                Assert.Equal({4464, 1, 770, 1026, 3, 0, 1234, 0, 10, 0, 0}, Enumerable.Range(9980, 10).Select(AddressOf Register).Append(Register(539)))
+                ' An empty field is refused: the dialog stays open and 539 goes back to 0.
+                Dim open As Boolean
+                Answer(Sub(f) f.BeginInvoke(Sub()
+                                                Dim d As ServoSecrets = f
+                                                d.m_serialnum.Text = ""
+                                                d.OK_Button.PerformClick()
+                                                open = d.Visible
+                                                d.Cancel_Button.PerformClick()
+                                            End Sub))
+                Pump(100) ' the closed dialog is let go before it opens again
+                Press(main, Keys.Control Or Keys.Alt Or Keys.S)
+                Assert.True(open)
+                Assert.Equal(0, Register(539))
+                Assert.StartsWith("Conversion from string """"", Messages.Last())
             End Sub)
     End Sub
 

@@ -41,6 +41,10 @@ Public Class ScopeTests
                 s.Button2.PerformClick() ' Get Data
                 Assert.Equal("7", IO.File.ReadAllLines(Grf)(4))
                 Assert.True(main.Timer.Enabled)
+                Using viewer = IO.File.Open(Grf, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None) ' the file is held open
+                    s.Button2.PerformClick()
+                End Using
+                Assert.True(main.Timer.Enabled And s.Timer.Enabled)
             End Sub)
     End Sub
 
@@ -56,6 +60,10 @@ Public Class ScopeTests
                 t.v_KP.Value = 77
                 t.v_APPLY.PerformClick()
                 Assert.Equal(77, Register(136))
+                t.v_SPEED.Value = 0
+                t.v_START.PerformClick()
+                Assert.Equal("Speed, Acceleration and Deceleration must not be 0!", Messages.Last())
+                t.v_SPEED.Value = 3000
                 t.v_START.PerformClick()
                 Assert.Equal({2, 13, 19}, {Register(115), Register(116), Register(120)}) ' ">=" on S13, trace 1 on S19
                 Assert.Equal(1, Register(547))
