@@ -18,10 +18,7 @@ Public Class Axis_Brake
         m_TOFF.Minimum = 0
         m_TOFF.Maximum = 3000
 
-        Dim v As Object
-        Dim p_v As VariantType
-        p_v = VariantType.Empty
-        v = p_v
+        Dim v As Object = VariantType.Empty
 
         If (m_CONNECTED) Then
 
@@ -43,10 +40,7 @@ Public Class Axis_Brake
     End Sub
     Private Sub MB_APPLY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MB_APPLY.Click
 
-        Dim v As Object
-        Dim p_v As VariantType
-        p_v = VariantType.Empty
-        v = p_v
+        Dim v As Object = VariantType.Empty
 
         If (m_CONNECTED) Then
 

@@ -18,8 +18,7 @@ Public Class Axis_CANOpen_Status
         M_SW_MASK.Minimum = 0
         ' 65535 is the largest value a 16-bit register holds; the control shows it in hex.
         M_SW_MASK.Maximum = 65535
-        Dim a As VariantType
-        Dim anArray As Object = a
+        Dim anArray As Object = VariantType.Empty
 
         If m_CONNECTED Then
 
@@ -38,8 +37,7 @@ Public Class Axis_CANOpen_Status
     End Sub
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
-        Dim a As VariantType
-        Dim anArray As Object = a
+        Dim anArray As Object = VariantType.Empty
 
         If m_CONNECTED Then
 
@@ -341,8 +339,7 @@ Public Class Axis_CANOpen_Status
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim a As VariantType
-        Dim anArray As Object = a
+        Dim anArray As Object = VariantType.Empty
 
         '-- first of all read values saved on eeprom (LAP 128)
         m_srv.ReadOutputRegisters(247, 128, 2, anArray, VariantType.Long)

@@ -20,11 +20,7 @@ Public Class Axis_ConversionFactor
         Text = " Axis [" & Axis & "] Conversion Factor"
 
 
-        Dim reg As Object
-        Dim recr_params As VariantType
-
-
-        reg = recr_params
+        Dim reg As Object = VariantType.Empty
         If m_CONNECTED Then
             Select Case Axis
                 Case 1
@@ -46,9 +42,7 @@ Public Class Axis_ConversionFactor
     End Sub
 
     Private Sub MB_APPLY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MB_APPLY.Click
-        Dim reg As Object
-        Dim recr_params As VariantType
-        reg = recr_params
+        Dim reg As Object = VariantType.Empty
         If m_CONNECTED Then
 
             ' The indexing below relies on this call leaving twelve elements in reg. All twelve

@@ -8,10 +8,9 @@ Public Class DriveInterfaceForm
         Dim o, CustomP As Object
         Dim i, j, k As Integer
 
-        Dim vType As VariantType
         Me.Text = "Generic Parameters"
-        vType = Nothing : o = vType
-        vType = Nothing : CustomP = vType
+        o = VariantType.Empty
+        CustomP = VariantType.Empty
         ' Generic Parameters
         m_srv.ReadOutputRegisters(247, 0, 64, o, VariantType.Long)
         m_srv.ReadOutputRegisters(247, 64, 64, CustomP, VariantType.Long)
@@ -36,12 +35,11 @@ Public Class DriveInterfaceForm
 
     Private Sub ParamView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ParamView.CellValueChanged
         Dim o As Object
-        Dim q As VariantType
 
         ' Skips the change events raised while Load fills the grid. Without this flag, every
         ' loaded value would be written straight back to the drive.
         If e.RowIndex >= 0 And IsDataLoaded = True Then
-            q = Nothing : o = q
+            o = VariantType.Empty
             m_srv.ReadOutputRegisters(247, 0, 2, o)
             ' The row index is used as the register address, so rows must stay in register order 0
             ' to 127.

@@ -8,10 +8,7 @@ Public Class Drive_PowerStage
         M_FREQUENCY.Maximum = 20
         M_UNDERVOLTAGE.Minimum = 0
         M_UNDERVOLTAGE.Maximum = 500
-        Dim value As Object
-        Dim vt As VariantType
-        vt = VariantType.Empty
-        value = vt
+        Dim value As Object = VariantType.Empty
         If m_CONNECTED Then
             ' pwm frequency
             m_srv.ReadOutputRegisters(247, 3, 1, value)
@@ -31,10 +28,7 @@ Public Class Drive_PowerStage
     End Sub
 
     Private Sub B_APPLY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_APPLY.Click
-        Dim value As Object
-        Dim vt As VariantType
-        vt = VariantType.Empty
-        value = vt
+        Dim value As Object = VariantType.Empty
         If m_CONNECTED Then
             ' pwm frequency
             m_srv.ReadOutputRegisters(247, 0, 1, value)

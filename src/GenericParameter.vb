@@ -26,12 +26,11 @@ Public Class GenericParameter
         Dim parTokens
         Dim x As System.Collections.ArrayList
         Dim buffer
-        Dim localVariantType As VariantType
 
 
         ' Lets the form see Ctrl+U even while the grid has focus.
         Me.KeyPreview = True
-        buffer = localVariantType
+        buffer = VariantType.Empty
         Me.Height = 400
         Me.Width = 400
 
@@ -120,11 +119,10 @@ Public Class GenericParameter
     Private Sub DataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellValueChanged
         On Error Resume Next
         Dim buffer
-        Dim localVariantType As VariantType
 
         'come back from validation
         If e.RowIndex >= 0 And IsDataLoaded Then
-            buffer = localVariantType
+            buffer = VariantType.Empty
             If m_CONNECTED <> 0 Then m_srv.ReadOutputRegisters(247, 0, 2, buffer)
             If IsNumeric(Me.DataGridView.Rows(e.RowIndex).Cells(1).Value) Then
                 ' Inverse of the display scaling: 150 entered with scaler 10 writes 1500.
@@ -139,10 +137,9 @@ Public Class GenericParameter
         On Error Resume Next
 
         Dim buffer
-        Dim localVariantType As VariantType
         Dim i, j, k As Integer
 
-        buffer = localVariantType
+        buffer = VariantType.Empty
         If e.Control And e.KeyCode = Keys.U Then
             ' Writes are suppressed while the refreshed values are put into the cells.
             IsDataLoaded = False

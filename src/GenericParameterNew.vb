@@ -94,9 +94,7 @@ Public Class GenericParameterNew
         Dim numReg As Integer
         Dim Data As Object
         Dim I, C As Integer
-        Dim vt1 As Microsoft.VisualBasic.VariantType
-        vt1 = Nothing
-        Data = vt1
+        Data = VariantType.Empty
 
 
 
@@ -312,13 +310,11 @@ Public Class GenericParameterNew
     Private Sub DataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellValueChanged
 
         Dim Data As Object
-        Dim vt1 As Microsoft.VisualBasic.VariantType
         Dim DwData As Long
         Dim dw_Low As Long
         Dim dw_high As Long
         Dim strData As String
-        vt1 = Nothing
-        Data = vt1
+        Data = VariantType.Empty
 
 
         On Error Resume Next

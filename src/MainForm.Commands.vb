@@ -54,8 +54,7 @@ Partial Public Class MainForm
         Dim Str As String
         Dim k As Integer
         Dim Str_e As Integer
-        Dim R, r2 As VariantType
-        Value = r2
+        Value = VariantType.Empty
         SFD1.FileName = ("TEST")
         SFD1.Filter = ("*.PRM|*.prm")
 
@@ -198,8 +197,7 @@ Partial Public Class MainForm
             Exit Sub
         End If
         If MsgBox("Are you sure to Restore to Default?", vbYesNo) = vbNo Then Exit Sub
-        Dim R, r2 As VariantType
-        Val = r2
+        Val = VariantType.Empty
         ' The read only gives Val an array to write from. Only Val(0) is used, and it is
         ' overwritten.
         Retlong = m_srv.ReadOutputRegisters(247, 512, 3, Val, vbLong)
@@ -223,9 +221,7 @@ Partial Public Class MainForm
             Exit Sub
         End If
         If MsgBox("Save to Flash?", vbYesNo) = vbNo Then Exit Sub
-        Dim R, r2 As VariantType
-        Dim Val As Object
-        Val = r2
+        Dim Val As Object = VariantType.Empty
         Dim err As Long
         Dim Bar As ToolStripProgressBar
         ' As in the restore, this read only supplies the Val array.
@@ -449,9 +445,7 @@ Partial Public Class MainForm
     ''' no prompt and no bit-0 check.
     ''' </summary>
     Private Sub Stop_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stop_Button.Click
-        Dim R, r2 As VariantType
-        Dim Val As Object
-        Val = r2
+        Dim Val As Object = VariantType.Empty
         If m_CONNECTED Then
             ' The read is done only to give Val an array; its values are not used.
             m_srv.ReadOutputRegisters(247, 0, 2, Val)
@@ -535,8 +529,7 @@ Partial Public Class MainForm
             Exit Sub
         End If
         If MsgBox("Are you sure to Reset the Drive?", vbYesNo) = vbNo Then Exit Sub
-        Dim R, r2 As VariantType
-        Val = r2
+        Val = VariantType.Empty
         Retlong = m_srv.ReadOutputRegisters(247, 512, 2, Val, vbLong)
         Val(0) = 0
         Retlong = m_srv.PresetSingleRegister(247, 516, Val(0), vbLong)

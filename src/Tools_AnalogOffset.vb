@@ -19,10 +19,7 @@ Public Class Tools_AnalogOffset
         m_OFFSET.Minimum = -10000
         m_OFFSET.Maximum = 10000
 
-        Dim v As Object
-        Dim p_v As VariantType
-        p_v = VariantType.Empty
-        v = p_v
+        Dim v As Object = VariantType.Empty
 
         If (m_CONNECTED) Then
             m_srv.ReadOutputRegisters(247, Address(), 1, v)
