@@ -135,8 +135,6 @@ Public Class Scope
         Dim con2 As Double
         Dim raw As Double
         Dim ratio As Double
-        Dim lency As Long
-        Dim lexcy As Long
 
         Dim Keys As ArrayList
         Dim mA_mVA As String
@@ -144,7 +142,6 @@ Public Class Scope
         Dim M_INFO As Object
 
         Dim tipo As Integer
-        Dim lxy As Long
 
         If m_CONNECTED <> 0 Then
             m_srv.ReadOutputRegisters(247, 120, 8, registers1, VariantType.Long)
@@ -232,10 +229,6 @@ Public Class Scope
             ' scale cannot divide here.
             T_VALUE.Value = CDec(Build32(registers2(2), registers2(3)) / ris)
 
-            lency = CLng(registers2(2))
-            lexcy = CLng(registers2(3))
-            lxy = lexcy * 65536 + lency
-
             For id = 0 To 7
                 ' Unpacks the trace word built in SCOPE_START and Button3_Click. The masks must
                 ' match the 8192 and 1024 multipliers used there.
@@ -303,8 +296,6 @@ Public Class Scope
         Dim ratio As Double
 
         Dim trigValue As Long
-        Dim mlency As Long
-        Dim mlexcy As Long
 
         Dim M_INFO As Object
         Dim Keys As ArrayList
@@ -407,11 +398,8 @@ Public Class Scope
                 ' Example: 2.5 with a factor of 1000 gives 2500, low 2500, high 0.
                 trigValue = T_VALUE.Value * ris
 
-                mlency = trigValue And &HFFFF
-                mlexcy = (trigValue And &HFFFF0000) >> 16
-
-                registers1(2) = mlency
-                registers1(3) = mlexcy
+                registers1(2) = trigValue And &HFFFF
+                registers1(3) = (trigValue And &HFFFF0000) >> 16
                 registers1(4) = T_DELAY.Value
 
                 ' Trigger block at 115-119: mode (0 none, 1 for "<=", 2 for ">="), signal number,
@@ -442,7 +430,7 @@ Public Class Scope
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Button.Click
+    Private Sub Start_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Button.Click
 
         ' A second press only clears the flag so Timer_Tick will not download. Nothing is written
         ' to the drive.
@@ -476,7 +464,6 @@ Public Class Scope
 
         Dim errcode As Integer
         Dim try_ As Integer
-        Dim mypr As Process
 
         If m_CONNECTED <> 0 Then
             errcode = 1
@@ -601,15 +588,15 @@ Public Class Scope
                     End If
 
                     For j = 0 To 31
-                        Dim lency As Long
+                        Dim sample As Long
                         ' The sample is the low word plus the high word times 65536. Field 3 equal to
                         ' 1 passes it through SignedValueLong; otherwise it stays unsigned. Either way
                         ' it is divided by the signal's scale.
-                        lency = Convert.ToInt64(registers3(2 * j) + registers3(2 * j + 1) * 65536)
+                        sample = Convert.ToInt64(registers3(2 * j) + registers3(2 * j + 1) * 65536)
                         If Val(mA_mVA(3)) = 1 Then
-                            mymatrix(cycles * id + (i - 1) * 32 + j) = SignedValueLong(lency) / raw
+                            mymatrix(cycles * id + (i - 1) * 32 + j) = SignedValueLong(sample) / raw
                         Else
-                            mymatrix(cycles * id + (i - 1) * 32 + j) = lency / raw
+                            mymatrix(cycles * id + (i - 1) * 32 + j) = sample / raw
                         End If
                     Next j
 
@@ -678,7 +665,7 @@ Public Class Scope
         End Try
 
         ' The viewer starts here only when connected; Button3_Click_1 starts it unconditionally.
-        If m_CONNECTED <> 0 Then mypr = Process.Start("Scope.exe", "LOAD")
+        If m_CONNECTED <> 0 Then Process.Start("Scope.exe", "LOAD")
 
     End Sub
 
@@ -740,7 +727,7 @@ Public Class Scope
     End Sub
 
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim mypr As Process = Process.Start("Scope.exe", "LOAD")
+        Process.Start("Scope.exe", "LOAD")
     End Sub
 #End Region
 
