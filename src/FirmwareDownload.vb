@@ -4,16 +4,14 @@ Imports System.Threading
 
 Public Class FirmwareDownload
     Dim t As Thread
-    Dim A As ListBox
     Dim I_Progress As Integer
     Dim Interrupt As Boolean
     Dim ReadBuffer As String
     Dim ThreadBuffer As String
     Private Delegate Sub UpdateFormDelegate()
-    Dim UpdateFormDelegate1 As UpdateFormDelegate
-    Dim UpdateFormDelegate2 As UpdateFormDelegate
-    Dim UpdateFormDelegate3 As UpdateFormDelegate
-    Dim UpdateFormDelegate4 As UpdateFormDelegate
+    Dim UpdateDisplayDelegate As UpdateFormDelegate
+    Dim UpdateListDelegate As UpdateFormDelegate
+    Dim UpdateProgressDelegate As UpdateFormDelegate
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
         'MODBUS SERIAL PORT
@@ -74,8 +72,8 @@ Public Class FirmwareDownload
         Me.Update()
     End Sub
     Private Sub ThreadDWL()
-        UpdateFormDelegate3 = New UpdateFormDelegate(AddressOf UpdateList)
-        UpdateFormDelegate4 = New UpdateFormDelegate(AddressOf UpdateProgress)
+        UpdateListDelegate = New UpdateFormDelegate(AddressOf UpdateList)
+        UpdateProgressDelegate = New UpdateFormDelegate(AddressOf UpdateProgress)
         SerialPort.PortName = "COM" & m_Port
         SerialPort.StopBits = StopBits.One
         SerialPort.BaudRate = m_Speed
@@ -100,17 +98,17 @@ Public Class FirmwareDownload
             ThreadBuffer = ">> Unable to Open COM" & m_Port & " PORT " & ex.Message
             ' The worker thread must not touch controls, so each update is marshalled to the UI
             ' thread.
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
             GoTo ENDT
         End Try
 
         Try
             ThreadBuffer = "## SEND a"
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
             SerialPort.Write("a")
         Catch ex As Exception
             ThreadBuffer = "## Write Error [a]: " & ex.Message
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
             GoTo ENDT
         End Try
         SerialOK = False
@@ -122,11 +120,11 @@ Public Class FirmwareDownload
                 Response = SerialPort.ReadLine
             Catch
                 ThreadBuffer = ">> Timeout Error Reading RS232"
-                Me.Invoke(UpdateFormDelegate3)
+                Me.Invoke(UpdateListDelegate)
                 GoTo ENDT
             End Try
             ThreadBuffer = ">> " & Response
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
             ' Lines of 4 characters or fewer are only logged, which also keeps Substring(0, 3) in
             ' range.
             If Response.Length > 4 Then
@@ -141,7 +139,7 @@ Public Class FirmwareDownload
                     GoOn = False
                     'FOUND ERROR
                     ThreadBuffer = ">> 00> ERROR FOUND"
-                    Me.Invoke(UpdateFormDelegate3)
+                    Me.Invoke(UpdateListDelegate)
                 End If
                 ' A "09>" prompt is answered with "y" and the loop keeps reading for the next
                 ' prompt.
@@ -150,7 +148,7 @@ Public Class FirmwareDownload
                         SerialPort.Write("y")
                     Catch ex As Exception
                         ThreadBuffer = "## Write Error [y]: " & ex.Message
-                        Me.Invoke(UpdateFormDelegate3)
+                        Me.Invoke(UpdateListDelegate)
                         GoTo ENDT
                     End Try
                 End If
@@ -161,7 +159,7 @@ Public Class FirmwareDownload
             ' returns, and a ReadLine can block for up to the 15 s ReadTimeout.
             If DiffSec > 20 Then
                 ThreadBuffer = "Time Out 20s Elapsed!  Prease Reset your System and Retry"
-                Me.Invoke(UpdateFormDelegate3)
+                Me.Invoke(UpdateListDelegate)
                 GoOn = False
             End If
         End While
@@ -173,7 +171,7 @@ Public Class FirmwareDownload
             ' The DataReceived handler appends text to the last list entry, so there must be an
             ' entry to append to.
             ThreadBuffer = ">> "
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
 
             Dim FF As New FileStream(M_FILENAME.Text, FileMode.Open, FileAccess.Read)
             Dim temp(FF.Length - 1) As Byte
@@ -181,14 +179,14 @@ Public Class FirmwareDownload
             ' For 98304 bytes this gives blocks 0 to 3071; block 3071 covers bytes 98272 to 98303.
             For SerialI = 0 To (FF.Length / 32) - 1
                 I_Progress = SerialI
-                Me.Invoke(UpdateFormDelegate4)
+                Me.Invoke(UpdateProgressDelegate)
                 Try
                     ' A failed block is logged and the download stops.
                     SerialPort.Write(temp, SerialI * 32, 32)
                     Threading.Thread.Sleep(1)
                 Catch ex As Exception
                     ThreadBuffer = "##  Write Error [" & SerialI & "]: " & ex.Message
-                    Me.Invoke(UpdateFormDelegate3)
+                    Me.Invoke(UpdateListDelegate)
                     FF.Close()
                     GoTo ENDT
                 End Try
@@ -198,7 +196,7 @@ Public Class FirmwareDownload
             MsgBox("Download Completed!")
         Else
             ThreadBuffer = "##  End"
-            Me.Invoke(UpdateFormDelegate3)
+            Me.Invoke(UpdateListDelegate)
         End If
 ENDT:
         SerialPort.Close()
@@ -279,9 +277,9 @@ ENDT:
     End Sub
     Private Sub SerialPort_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort.DataReceived
         If Interrupt = True Then
-            UpdateFormDelegate1 = New UpdateFormDelegate(AddressOf UpdateDisplay)
+            UpdateDisplayDelegate = New UpdateFormDelegate(AddressOf UpdateDisplay)
             ReadBuffer = SerialPort.ReadExisting()
-            Me.Invoke(UpdateFormDelegate1)
+            Me.Invoke(UpdateDisplayDelegate)
 
         End If
     End Sub
