@@ -124,7 +124,7 @@ Public Class AxisStatus
         Timer.Enabled = True
     End Sub
 
-    Private Sub m_disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_disable.Click
+    Private Sub b_disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_disable.Click
         Dim valore As Object = CType(0, VariantType)
 
         If m_CONNECTED Then

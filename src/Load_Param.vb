@@ -12,7 +12,7 @@ Public Class Load_Param
         Me.Close()
     End Sub
 
-    Private Sub Load_From_File_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Load_Param_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Defaults map each set to its own slot: index 0 is Axis #1, index 1 is Axis #2, Generic
         ' to Generic.
         CB_Axis1.SelectedIndex = 0

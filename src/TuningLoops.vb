@@ -21,7 +21,7 @@ Public Class TuningLoops
     Private aVal2 As Object
 
     '------------------------------------------------------------------------
-    Private Sub AXIS1_Output_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TuningLoops_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "Tuning Axis #" & CStr(m_Axis)
         mStart = False
