@@ -10,7 +10,7 @@ Public Class CommunicationParameters
         Funzioni_Varie.myIniFile.ChangeValue("PARITY", "COMUNICATION", m_PARITY.Text)
         Funzioni_Varie.myIniFile.ChangeValue("DATA", "COMUNICATION", m_DATA.Text)
         ' A relative path, so the file is written to the current working directory.
-        Funzioni_Varie.myIniFile.Save("servo.ini")
+        Funzioni_Varie.myIniFile.Save(m_INIFILE)
         Me.Close()
     End Sub
 

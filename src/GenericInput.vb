@@ -273,7 +273,7 @@ Public Class GenericInput
 
     Private Sub DataGridView_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView.CellValidating
 
-        Dim newInteger As Double
+        Dim newValue As Double
 
         On Error Resume Next
 
@@ -281,10 +281,10 @@ Public Class GenericInput
 
             If IsNumeric(e.FormattedValue) Then
 
-                newInteger = Convert.ToDouble(e.FormattedValue)
+                newValue = Convert.ToDouble(e.FormattedValue)
 
                 ' The limits apply to the number as typed in the grid, before it is scaled.
-                If newInteger > aMax(e.RowIndex) Or newInteger < aMin(e.RowIndex) Then
+                If newValue > aMax(e.RowIndex) Or newValue < aMin(e.RowIndex) Then
 
                     ' Data not ok
 
