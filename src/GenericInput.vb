@@ -38,17 +38,17 @@ Public Class GenericInput
         Dim keys As Collections.ArrayList
         keys = myIniFile.GetKeys("GENERIC_INPUT")
         Select Case type
-            Case 0
+            Case M_GENERIC
                 Me.Text = "Generic Inputs"
                 m_address = 512
                 m_size = 28
                 keys = myIniFile.GetKeys("GENERIC_INPUT")
-            Case 1
+            Case M_AXIS1
                 Me.Text = "Axis #1 Inputs"
                 m_address = 540
                 m_size = 50
                 keys = myIniFile.GetKeys("AXIS1_INPUT")
-            Case 2
+            Case M_AXIS2
                 Me.Text = "Axis #2 Inputs"
                 m_address = 590
                 m_size = 50

@@ -34,7 +34,7 @@ Public Class GenericOutput
 
         ' Any other type leaves the GENERIC_OUTPUT keys and a vOutput that stays all zeros.
         Select Case type
-            Case 0
+            Case M_GENERIC
                 Me.Text = "Generic Outputs"
                 m_address = &H280
                 m_size = 28
@@ -44,7 +44,7 @@ Public Class GenericOutput
                 Next i
 
                 list = myIniFile.GetKeys("GENERIC_OUTPUT")
-            Case 1
+            Case M_AXIS1
                 Me.Text = "Axis #1 Outputs"
                 m_address = &H2A4
                 m_size = 50
@@ -54,7 +54,7 @@ Public Class GenericOutput
                 Next i
 
                 list = myIniFile.GetKeys("AXIS1_OUTPUT")
-            Case 2
+            Case M_AXIS2
                 Me.Text = "Axis #2 Outputs"
                 m_address = &H2CE
                 m_size = 50
@@ -155,21 +155,21 @@ Public Class GenericOutput
         On Error Resume Next
 
         Select Case type
-            Case 0 ' Generic output
+            Case M_GENERIC
                 m_address = &H280
                 m_size = 28
 
                 For i = 0 To m_size - 1
                     vOutput(i) = CInt(Generic_Outputs(i))
                 Next i
-            Case 1 ' Axis #1 output
+            Case M_AXIS1
                 m_address = &H2A4
                 m_size = 50
 
                 For i = 0 To m_size - 1
                     vOutput(i) = CInt(Axis1_Outputs(i))
                 Next i
-            Case 2 ' Axis #2 output
+            Case M_AXIS2
                 m_address = &H2CE
                 m_size = 50
 

@@ -36,19 +36,19 @@ Public Class GenericParameter
 
         x = myIniFile.GetKeys("")
         Select Case type
-            Case 0
+            Case M_GENERIC
                 Me.Text = "Generic Parameters"
                 m_address = 0
                 m_size = 64
                 m_num = 2
                 x = myIniFile.GetKeys("GENERIC_PARAMETERS")
-            Case 1
+            Case M_AXIS1
                 Me.Text = "Axis #1 Parameters"
                 m_address = 128
                 m_size = 64
                 m_num = 3
                 x = myIniFile.GetKeys("AXIS1_PARAMETERS")
-            Case 2
+            Case M_AXIS2
                 Me.Text = "Axis #2 Parameters"
                 m_address = 320
                 m_size = 64

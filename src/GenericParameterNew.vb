@@ -42,21 +42,21 @@ Public Class GenericParameterNew
         ' their defaults.
         KeysL = myIniFile.GetKeys("")
         Select Case type
-            Case 0
+            Case M_GENERIC
                 Text = "Generic Parameters"
                 m_address = 0
                 m_size = 64
                 m_num = 2
                 KeysL = myIniFile.GetKeys("GENERIC_PARAMETERSN")
 
-            Case 1
+            Case M_AXIS1
                 Text = "Axis #1 Parameters"
                 m_address = 128
                 m_size = 64
                 m_num = 3
                 KeysL = myIniFile.GetKeys("AXIS1_PARAMETERSN")
 
-            Case 2
+            Case M_AXIS2
                 Text = "Axis #2 Parameters"
                 m_address = 320
                 m_size = 64

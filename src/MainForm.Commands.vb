@@ -133,15 +133,15 @@ Partial Public Class MainForm
         Dim Form_Output1, Form_Output2, Form_Output3 As New GenericOutput
         Dim Form_Input1, Form_Input2, Form_Input3 As New GenericInput
         Dim Form_Parameter1, Form_Parameter2, Form_Parameter3 As New GenericParameterNew
-        Form_Output1.type = 0   '0=Common 1=Axis 1 2=Axis 2
-        Form_Output2.type = 1
-        Form_Output3.type = 2
-        Form_Input1.type = 0    '0=Common 1=Axis 1 2=Axis 2
-        Form_Input2.type = 1
-        Form_Input3.type = 2
-        Form_Parameter1.type = 0  '0=Common 1=Axis 1 2=Axis 2
-        Form_Parameter2.type = 1
-        Form_Parameter3.type = 2
+        Form_Output1.type = M_GENERIC
+        Form_Output2.type = M_AXIS1
+        Form_Output3.type = M_AXIS2
+        Form_Input1.type = M_GENERIC
+        Form_Input2.type = M_AXIS1
+        Form_Input3.type = M_AXIS2
+        Form_Parameter1.type = M_GENERIC
+        Form_Parameter2.type = M_AXIS1
+        Form_Parameter3.type = M_AXIS2
         Form_Output1.MdiParent = Me
         Form_Output2.MdiParent = Me
         Form_Output3.MdiParent = Me
@@ -353,15 +353,15 @@ Partial Public Class MainForm
         Dim Form_Output1, Form_Output2, Form_Output3 As New GenericOutput
         Dim Form_Input1, Form_Input2, Form_Input3 As New GenericInput
         Dim Form_Parameter1, Form_Parameter2, Form_Parameter3 As New GenericParameterNew
-        Form_Output1.type = 0   '0=Common 1=Axis 1 2=Axis 2
-        Form_Output2.type = 1
-        Form_Output3.type = 2
-        Form_Input1.type = 0    '0=Common 1=Axis 1 2=Axis 2
-        Form_Input2.type = 1
-        Form_Input3.type = 2
-        Form_Parameter1.type = 0  '0=Common 1=Axis 1 2=Axis 2
-        Form_Parameter2.type = 1
-        Form_Parameter3.type = 2
+        Form_Output1.type = M_GENERIC
+        Form_Output2.type = M_AXIS1
+        Form_Output3.type = M_AXIS2
+        Form_Input1.type = M_GENERIC
+        Form_Input2.type = M_AXIS1
+        Form_Input3.type = M_AXIS2
+        Form_Parameter1.type = M_GENERIC
+        Form_Parameter2.type = M_AXIS1
+        Form_Parameter3.type = M_AXIS2
         Form_Output1.MdiParent = Me
         Form_Output2.MdiParent = Me
         Form_Output3.MdiParent = Me
@@ -387,7 +387,7 @@ Partial Public Class MainForm
     Private Sub InputToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InputToolStripMenuItem3.Click
         Dim _Form As New GenericInput
         If m_CONNECTED Then
-            _Form.type = 1 '0=Common, 1=Axis 1, 2=Axis 2)
+            _Form.type = M_AXIS1
             _Form.MdiParent = Me
             _Form.Show()
         End If
@@ -396,7 +396,7 @@ Partial Public Class MainForm
     Private Sub OutputToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OutputToolStripMenuItem3.Click
         Dim _Form As New GenericOutput
         If m_CONNECTED Then
-            _Form.type = 1 '0=Common, 1=Axis 1, 2=Axis 2)
+            _Form.type = M_AXIS1
             _Form.MdiParent = Me
             _Form.Show()
         End If
@@ -406,7 +406,7 @@ Partial Public Class MainForm
         Dim _form As New GenericParameterNew
 
         If m_CONNECTED Then
-            _form.type = 1 '0=Common, 1=Axis 1, 2=Axis 2)
+            _form.type = M_AXIS1
             _form.MdiParent = Me
             _form.Show()
         End If
@@ -415,7 +415,7 @@ Partial Public Class MainForm
     Private Sub InputToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles InputToolStripMenuItem.Click
         Dim _Form As New GenericInput
         If m_CONNECTED Then
-            _Form.type = 2 '0=Common, 1=Axis 1, 2=Axis 2)
+            _Form.type = M_AXIS2
             _Form.MdiParent = Me
             _Form.Show()
         End If
@@ -424,7 +424,7 @@ Partial Public Class MainForm
     Private Sub OutputToolStripMenuItem_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles OutputToolStripMenuItem.Click
         Dim _Form As New GenericOutput
         If m_CONNECTED Then
-            _Form.type = 2 '0=Common, 1=Axis 1, 2=Axis 2)
+            _Form.type = M_AXIS2
             _Form.MdiParent = Me
             _Form.Show()
         End If
@@ -434,7 +434,7 @@ Partial Public Class MainForm
         Dim _form As New GenericParameterNew
 
         If m_CONNECTED Then
-            _form.type = 2 '0=Common, 1=Axis 1, 2=Axis 2)
+            _form.type = M_AXIS2
             _form.MdiParent = Me
             _form.Show()
         End If

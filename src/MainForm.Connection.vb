@@ -153,19 +153,17 @@ Partial Public Class MainForm
             Dim Generic_Parameter_Axis2 As New GenericParameterNew
 
 
-            ' type 0 is the generic block, 1 is axis 1 and 2 is axis 2, the same as the menu
-            ' handlers below.
-            Generic_Output.type = 0
-            Generic_Output_Axis1.type = 1
-            Generic_Output_Axis2.type = 2
+            Generic_Output.type = M_GENERIC
+            Generic_Output_Axis1.type = M_AXIS1
+            Generic_Output_Axis2.type = M_AXIS2
 
-            Generic_Input.type = 0
-            Generic_Input_Axis1.type = 1
-            Generic_Input_Axis2.type = 2
+            Generic_Input.type = M_GENERIC
+            Generic_Input_Axis1.type = M_AXIS1
+            Generic_Input_Axis2.type = M_AXIS2
 
-            Generic_Parameter.type = 0
-            Generic_Parameter_Axis1.type = 1
-            Generic_Parameter_Axis2.type = 2
+            Generic_Parameter.type = M_GENERIC
+            Generic_Parameter_Axis1.type = M_AXIS1
+            Generic_Parameter_Axis2.type = M_AXIS2
 
 
             Generic_Output.MdiParent = Me
@@ -483,7 +481,7 @@ Partial Public Class MainForm
         Dim Generic_Input As New GenericInput
 
         If m_CONNECTED Then
-            Generic_Input.type = 1
+            Generic_Input.type = M_AXIS1
             Generic_Input.MdiParent = Me
             Generic_Input.Show()
         End If
@@ -492,7 +490,7 @@ Partial Public Class MainForm
         Dim Generic_Input As New GenericInput
 
         If m_CONNECTED Then
-            Generic_Input.type = 2
+            Generic_Input.type = M_AXIS2
             Generic_Input.MdiParent = Me
             Generic_Input.Show()
         End If
@@ -502,7 +500,7 @@ Partial Public Class MainForm
         Dim Generic_Input As New GenericInput
 
         If m_CONNECTED Then
-            Generic_Input.type = 0
+            Generic_Input.type = M_GENERIC
             Generic_Input.MdiParent = Me
             Generic_Input.Show()
         End If
@@ -512,7 +510,7 @@ Partial Public Class MainForm
         Dim GenericOutput As New GenericOutput
 
         If m_CONNECTED Then
-            GenericOutput.type = 1
+            GenericOutput.type = M_AXIS1
             GenericOutput.MdiParent = Me
             GenericOutput.Show()
         End If
@@ -521,7 +519,7 @@ Partial Public Class MainForm
         Dim GenericOutput As New GenericOutput
 
         If m_CONNECTED Then
-            GenericOutput.type = 2
+            GenericOutput.type = M_AXIS2
             GenericOutput.MdiParent = Me
             GenericOutput.Show()
         End If
@@ -530,7 +528,7 @@ Partial Public Class MainForm
         Dim GenericOutput As New GenericOutput
 
         If m_CONNECTED Then
-            GenericOutput.type = 0
+            GenericOutput.type = M_GENERIC
             GenericOutput.MdiParent = Me
             GenericOutput.Show()
         End If
@@ -541,7 +539,7 @@ Partial Public Class MainForm
         Dim GenericParameter As New GenericParameterNew
 
         If m_CONNECTED Then
-            GenericParameter.type = 1
+            GenericParameter.type = M_AXIS1
 
             GenericParameter.MdiParent = Me
             GenericParameter.Show()
@@ -551,7 +549,7 @@ Partial Public Class MainForm
         Dim GenericParameter As New GenericParameterNew
 
         If m_CONNECTED Then
-            GenericParameter.type = 2
+            GenericParameter.type = M_AXIS2
 
             GenericParameter.MdiParent = Me
             GenericParameter.Show()
@@ -562,7 +560,7 @@ Partial Public Class MainForm
         Dim GenericParameter As New GenericParameterNew
 
         If m_CONNECTED Then
-            GenericParameter.type = 0
+            GenericParameter.type = M_GENERIC
 
             GenericParameter.MdiParent = Me
             GenericParameter.Show()
