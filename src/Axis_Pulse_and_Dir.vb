@@ -23,8 +23,8 @@ Public Class Axis_Pulse_and_Dir
             M_POLARITY.Checked = IOValues(1)
             ' Register 3 is passed before register 2. This matches MB_APPLY_Click, which writes
             ' GetHVal to index 3 and GetLVal to index 2.
-            P_NUM.Value = UnsignedFromValue(CInt(IOValues(3)), CInt(IOValues(2)))
-            P_DIV.Value = UnsignedFromValue(CInt(IOValues(5)), CInt(IOValues(4)))
+            P_NUM.Value = UnsignedFromValue(IOValues(3), IOValues(2))
+            P_DIV.Value = UnsignedFromValue(IOValues(5), IOValues(4))
         End If
     End Sub
 

@@ -160,21 +160,21 @@ Public Class GenericOutput
                 m_size = 28
 
                 For i = 0 To m_size - 1
-                    vOutput(i) = CInt(Generic_Outputs(i))
+                    vOutput(i) = Generic_Outputs(i)
                 Next i
             Case M_AXIS1
                 m_address = &H2A4
                 m_size = 50
 
                 For i = 0 To m_size - 1
-                    vOutput(i) = CInt(Axis1_Outputs(i))
+                    vOutput(i) = Axis1_Outputs(i)
                 Next i
             Case M_AXIS2
                 m_address = &H2CE
                 m_size = 50
 
                 For i = 0 To m_size - 1
-                    vOutput(i) = CInt(Axis2_Outputs(i))
+                    vOutput(i) = Axis2_Outputs(i)
                 Next i
 
         End Select

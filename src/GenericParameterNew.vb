@@ -335,7 +335,7 @@ Public Class GenericParameterNew
                 Else        'aType hex
 
                     strData = CType(DataGridView.Rows(e.RowIndex).Cells(1).Value, String)
-                    strData = strData.Trim(CType(" ", Char))
+                    strData = strData.Trim(" "c)
                     Data(0) = CInt(Convert.ToInt32(strData.Substring(2, strData.Length - 2), 16) * aScaler(e.RowIndex))
 
                 End If
@@ -353,7 +353,7 @@ Public Class GenericParameterNew
                 Else    'aType hex
 
                     strData = CType(DataGridView.Rows(e.RowIndex).Cells(1).Value, String)
-                    strData = strData.Trim(CType(" ", Char))
+                    strData = strData.Trim(" "c)
                     DwData = Convert.ToInt64(strData.Substring(2, strData.Length - 2), 16) * aScaler(e.RowIndex)
 
                 End If

@@ -31,7 +31,7 @@ Public Class TestLoop
                         ' high to 555; 80000 gives 14464 and 1.
                         NewObj(0) = P1.Value And 65535
                         NewObj(1) = (P1.Value And &HFFFF0000) >> 16
-                        m_srv.PresetMultipleRegisters(247, 554, 2, CObj(NewObj))
+                        m_srv.PresetMultipleRegisters(247, 554, 2, NewObj)
                         ' Writing 0 before 1 makes each command a 0-to-1 change on register 547,
                         ' even if it already holds 1.
                         NewObj(0) = 0
@@ -55,7 +55,7 @@ Public Class TestLoop
                     If m_CONNECTED <> 0 Then
                         NewObj(0) = P2.Value And 65535
                         NewObj(1) = (P2.Value And &HFFFF0000) >> 16
-                        m_srv.PresetMultipleRegisters(247, 554, 2, CObj(NewObj))
+                        m_srv.PresetMultipleRegisters(247, 554, 2, NewObj)
                         NewObj(0) = 0
                         m_srv.PresetSingleRegister(247, 547, NewObj(0))
                         NewObj(0) = 1
