@@ -317,10 +317,8 @@ Partial Public Class MainForm
         End If
 
         Dim Value As Object
-        Dim Modbus_Address As Object
 
         Value = New Microsoft.VisualBasic.VariantType
-        Modbus_Address = New Microsoft.VisualBasic.VariantType
         Dim Time_Start As DateTime
         Time_Start = Date.Now
         Dim nret As Integer
